@@ -99,9 +99,8 @@ Module Functionen
                         Werte.Druckdaten(Zaehl).MyGrid = Eintrag
                     Case "my_sig"
                         Werte.Druckdaten(Zaehl).MySig = Eintrag
-                    ' Shares MySig with my_sig, so whichever tag comes later in the record wins.
                     Case "my_siginfo"
-                        Werte.Druckdaten(Zaehl).MySig = Eintrag
+                        Werte.Druckdaten(Zaehl).MySigInfo = Eintrag
                     Case "operator"
                         Werte.Druckdaten(Zaehl).Operat = Eintrag
                     Case "mode"

@@ -108,7 +108,7 @@ Public Class Karte
 
     Private Sub cmdDrucken_Click(sender As Object, e As EventArgs) Handles cmdDrucken.Click
         Kartendruck.DefaultPageSettings.Landscape = True
-        Kartendruck.DefaultPageSettings.PaperSize = New Printing.PaperSize("A6", 105, 148)
+        Kartendruck.DefaultPageSettings.PaperSize = New Printing.PaperSize("A6", 413, 583)
         Kartendruck.DefaultPageSettings.PrinterSettings.PrinterName = My.Settings.Ducker
 
         Vo = 0

@@ -188,9 +188,8 @@ Public Class frmKartendaten
                         Exit Sub
                 End Select
             End If
-
+            KartenDatenSichern()
         End If
-        KartenDatenSichern()
 
     End Sub
 

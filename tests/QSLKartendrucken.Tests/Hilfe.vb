@@ -28,6 +28,47 @@ Module Hilfe
         Return Nothing
     End Function
 
+    ''' <summary>Chooses the printer PDF on Start, as a user does before printing, and clicks the button.</summary>
+    Function MitPdf(knopf As String) As Action(Of Form)
+        Return Sub(f)
+                   CType(f, QSL_Kartendrucken.Start).ComboBox1.Text = "PDF"
+                   Hilfe.Knopf(f, knopf).PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Writes the text to a new temporary file with the given ending.</summary>
+    Function TempDatei(text As String, Optional endung As String = ".adi") As String
+        Dim pfad = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & endung)
+        If text IsNot Nothing Then IO.File.WriteAllText(pfad, text)
+        Return pfad
+    End Function
+
+    ''' <summary>
+    ''' The PDF queue's output folder: ~/PDF of the user in /etc/passwd, since the tests run with a
+    ''' temporary HOME.
+    ''' </summary>
+    Function Pdfs() As String()
+        Dim zeile = IO.File.ReadAllLines("/etc/passwd").First(Function(z) z.StartsWith(Environment.UserName & ":"))
+        Dim ordner = IO.Path.Combine(zeile.Split(":"c)(5), "PDF")
+        Return If(IO.Directory.Exists(ordner), IO.Directory.GetFiles(ordner, "*.pdf"), New String() {})
+    End Function
+
+    ''' <summary>Waits for the queue to write as many PDFs beside those there before; returns their text in order.</summary>
+    Function NeuePdfTexte(vorher As String(), anzahl As Integer) As String()
+        Dim neu As String() = {}
+        For i = 1 To 120
+            Thread.Sleep(500)
+            neu = Pdfs().Except(vorher).OrderBy(Function(p) IO.File.GetLastWriteTimeUtc(p)).ThenBy(Function(p) p.Length).ThenBy(Function(p) p).ToArray()
+            If neu.Length >= anzahl Then Exit For
+        Next
+        Return neu.Select(Function(p)
+                              Dim pdftotext = Process.Start(New ProcessStartInfo("pdftotext", """" & p & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                              Dim text = pdftotext.StandardOutput.ReadToEnd()
+                              pdftotext.WaitForExit()
+                              Return text
+                          End Function).ToArray()
+    End Function
+
     ''' <summary>Types the path into the file name box of a file dialog and accepts it.</summary>
     Function Datei(pfad As String) As Action(Of Form)
         Return Sub(f)
@@ -41,31 +82,38 @@ Module Hilfe
         QSL_Kartendrucken.My.Settings.Reset()
     End Sub
 
-    ''' <summary>Starts the program with its Main and does the steps; the program must end.</summary>
+    ''' <summary>
+    ''' Starts the program with its Main and does the steps; the program must end. A failure in a
+    ''' step or in the program closes its forms and fails the test.
+    ''' </summary>
     Sub Programm(ParamArray schritte() As Schritt)
         Dim offen As New Queue(Of Schritt)(schritte)
         Dim fehler As Exception = Nothing
+        Dim scheitern = Sub(ex As Exception)
+                            If fehler Is Nothing Then fehler = ex
+                            Application.Exit()
+                        End Sub
         Dim t As New Thread(Sub()
                                 Try
-                                    AddHandler Application.ThreadException, Sub(o, e)
-                                                                                fehler = e.Exception
-                                                                                Application.Exit()
-                                                                            End Sub
+                                    AddHandler Application.ThreadException, Sub(o, e) scheitern(e.Exception)
                                     Dim uhr As New Windows.Forms.Timer With {.Interval = 50}
-                                    AddHandler uhr.Tick, Sub() Weiter(offen)
+                                    AddHandler uhr.Tick, Sub() Weiter(offen, scheitern)
                                     uhr.Start()
                                     QSL_Kartendrucken.My.MyApplication.Main(New String() {})
                                     uhr.Stop()
                                 Catch ex As Exception
-                                    fehler = ex
+                                    scheitern(ex)
                                 End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.IsBackground = True
         t.Start()
-        If Not t.Join(60000) Then
-            Throw New TimeoutException("Das Programm läuft noch; offen: " & String.Join(", ", offen.Select(Function(x) x.Fenster)))
-        End If
+        Dim uhrzeit = Stopwatch.StartNew()
+        Do Until t.Join(200) OrElse fehler IsNot Nothing
+            If uhrzeit.Elapsed.TotalSeconds > 60 Then
+                Throw New TimeoutException("Das Programm läuft noch; offen: " & String.Join(", ", offen.Select(Function(x) x.Fenster)))
+            End If
+        Loop
         If fehler IsNot Nothing Then Throw New Exception("Fehler im Programm: " & fehler.ToString(), fehler)
         Assert.True(offen.Count = 0, "Programm beendet, bevor alle Schritte getan waren: " & String.Join(", ", offen.Select(Function(x) x.Fenster)))
     End Sub
@@ -76,13 +124,23 @@ Module Hilfe
         Programm({S("Bedingung", Klick("Akzeptieren"))}.Concat(schritte).ToArray())
     End Sub
 
-    Private Sub Weiter(offen As Queue(Of Schritt))
+    ''' <summary>
+    ''' Does the next step on its form once that form is up. It runs after the tick, so that a modal
+    ''' dialog it opens gets ticks too.
+    ''' </summary>
+    Private Sub Weiter(offen As Queue(Of Schritt), scheitern As Action(Of Exception))
         If offen.Count = 0 Then Return
         Dim schritt = offen.Peek()
         For Each f In Application.OpenForms.Cast(Of Form).ToArray()
             If f.Visible AndAlso f.Enabled AndAlso (f.Name = schritt.Fenster OrElse f.Text = schritt.Fenster) Then
                 offen.Dequeue()
-                f.BeginInvoke(schritt.Tun, f)
+                f.BeginInvoke(Sub()
+                                  Try
+                                      schritt.Tun(f)
+                                  Catch ex As Exception
+                                      scheitern(ex)
+                                  End Try
+                              End Sub)
                 Return
             End If
         Next
