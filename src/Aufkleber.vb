@@ -46,10 +46,9 @@ Public Class Aufkleber
         ' appears and weitereBoegen stays 0.
         If AufklManko > 0 Then
             If AufklManko > 21 Then
-                ' The / operator yields a Double, and assigning it to an Integer rounds to nearest
-                ' instead of truncating. Example: AufklManko 44 gives 44 / 21 = 2.095, rounded to
-                ' 2, plus 1 makes 3. AufklManko 32 gives 1.52, rounded to 2, also 3.
-                weitereBoegen = AufklManko / 21 + 1
+                ' The sheets that the left-over records fill, a part-filled sheet counted as one.
+                ' Example: AufklManko 44 gives 3 and AufklManko 32 gives 2.
+                weitereBoegen = (AufklManko + 20) \ 21
             Else
                 weitereBoegen = 1
             End If
@@ -60,8 +59,9 @@ Public Class Aufkleber
                 GoTo Ende
             End If
         End If
-        ' The first sheet starts at the free label AufklAnz + 1. Resetting AufklAnz afterwards
-        ' makes every further sheet start at its first label.
+        ' The first sheet starts at the free label AufklAnz + 1 with the file's first record.
+        ' Resetting AufklAnz afterwards makes every further sheet start at its first label.
+        AufklStart = 0
         AufkleberDruck.Print()
         AufklAnz = 0
         ' With weitereBoegen 0 this loop runs no iteration, and only the one sheet above is

@@ -53,14 +53,17 @@ Module Hilfe
         Return If(IO.Directory.Exists(ordner), IO.Directory.GetFiles(ordner, "*.pdf"), New String() {})
     End Function
 
-    ''' <summary>Waits for the queue to write as many PDFs beside those there before; returns their text in order.</summary>
+    ''' <summary>Waits for the queue to write as many PDFs beside those there before; returns their texts.</summary>
     Function NeuePdfTexte(vorher As String(), anzahl As Integer) As String()
         Dim neu As String() = {}
         For i = 1 To 120
             Thread.Sleep(500)
-            neu = Pdfs().Except(vorher).OrderBy(Function(p) IO.File.GetLastWriteTimeUtc(p)).ThenBy(Function(p) p.Length).ThenBy(Function(p) p).ToArray()
+            neu = Pdfs().Except(vorher).ToArray()
             If neu.Length >= anzahl Then Exit For
         Next
+        ' A further job, one too many, would come right behind.
+        Thread.Sleep(2000)
+        neu = Pdfs().Except(vorher).ToArray()
         Return neu.Select(Function(p)
                               Dim pdftotext = Process.Start(New ProcessStartInfo("pdftotext", """" & p & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                               Dim text = pdftotext.StandardOutput.ReadToEnd()
@@ -97,7 +100,8 @@ Module Hilfe
                                 Try
                                     AddHandler Application.ThreadException, Sub(o, e) scheitern(e.Exception)
                                     Dim uhr As New Windows.Forms.Timer With {.Interval = 50}
-                                    AddHandler uhr.Tick, Sub() Weiter(offen, scheitern)
+                                    Dim zuletzt As Form = Nothing
+                                    AddHandler uhr.Tick, Sub() zuletzt = Weiter(offen, zuletzt, scheitern)
                                     uhr.Start()
                                     QSL_Kartendrucken.My.MyApplication.Main(New String() {})
                                     uhr.Stop()
@@ -111,7 +115,8 @@ Module Hilfe
         Dim uhrzeit = Stopwatch.StartNew()
         Do Until t.Join(200) OrElse fehler IsNot Nothing
             If uhrzeit.Elapsed.TotalSeconds > 60 Then
-                Throw New TimeoutException("Das Programm läuft noch; offen: " & String.Join(", ", offen.Select(Function(x) x.Fenster)))
+                Throw New TimeoutException("Das Programm läuft noch; offen: " & String.Join(", ", offen.Select(Function(x) x.Fenster)) &
+                    "; Fenster: " & String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name & "/" & f.Text & If(f.Visible, " sichtbar", "") & If(f.Modal, " modal", ""))))
             End If
         Loop
         If fehler IsNot Nothing Then Throw New Exception("Fehler im Programm: " & fehler.ToString(), fehler)
@@ -125,24 +130,24 @@ Module Hilfe
     End Sub
 
     ''' <summary>
-    ''' Does the next step on its form once that form is up. It runs after the tick, so that a modal
-    ''' dialog it opens gets ticks too.
+    ''' Does the next step on its form once that form has been up for two ticks, so that a modal loop
+    ''' that was closing has ended. The step runs after the tick, so that a modal dialog it opens
+    ''' gets ticks too. Returns the form that waits for its second tick.
     ''' </summary>
-    Private Sub Weiter(offen As Queue(Of Schritt), scheitern As Action(Of Exception))
-        If offen.Count = 0 Then Return
+    Private Function Weiter(offen As Queue(Of Schritt), zuletzt As Form, scheitern As Action(Of Exception)) As Form
+        If offen.Count = 0 Then Return Nothing
         Dim schritt = offen.Peek()
-        For Each f In Application.OpenForms.Cast(Of Form).ToArray()
-            If f.Visible AndAlso f.Enabled AndAlso (f.Name = schritt.Fenster OrElse f.Text = schritt.Fenster) Then
-                offen.Dequeue()
-                f.BeginInvoke(Sub()
-                                  Try
-                                      schritt.Tun(f)
-                                  Catch ex As Exception
-                                      scheitern(ex)
-                                  End Try
-                              End Sub)
-                Return
-            End If
-        Next
-    End Sub
+        Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(
+            Function(x) x.Visible AndAlso x.Enabled AndAlso (x.Name = schritt.Fenster OrElse x.Text = schritt.Fenster))
+        If f Is Nothing OrElse f IsNot zuletzt Then Return f
+        offen.Dequeue()
+        f.BeginInvoke(Sub()
+                          Try
+                              schritt.Tun(f)
+                          Catch ex As Exception
+                              scheitern(ex)
+                          End Try
+                      End Sub)
+        Return Nothing
+    End Function
 End Module
