@@ -75,8 +75,9 @@ Public Class AufkleberTests
         ' 16 free labels on the first sheet, then 37 contacts fill two more sheets.
         Dim bögen = NeuePdfTexte(vorher, 3)
         Assert.Equal(3, bögen.Length)
+        Dim alle = String.Concat(bögen)
         For i = 1 To 53
-            Assert.Equal(1, bögen.Sum(Function(t) (t.Length - t.Replace(Ruf(i), "").Length) \ 5))
+            Assert.Equal(1, (alle.Length - alle.Replace(Ruf(i), "").Length) \ 5)
         Next
     End Sub
 
