@@ -123,7 +123,7 @@ Public Class AufkleberTests
                                End Sub),
                     S("Aufkleber", druck.Drucken()),
                     S("Start", Klick("Ende")))
-        QSL_Kartendrucken.My.Settings.Reload()
+        NeuerStart()
         Assert.Equal(Color.Red.ToArgb(), QSL_Kartendrucken.My.Settings.RufzFarbe.ToArgb())
         Dim bild = CType(druck.Bilder.Single(), Bitmap)
         Assert.Contains(Enumerable.Range(0, bild.Width \ 4).SelectMany(Function(x) Enumerable.Range(0, bild.Height \ 4).Select(Function(y) bild.GetPixel(x * 4, y * 4).ToArgb())), Function(farbe) farbe = Color.Red.ToArgb())

@@ -80,9 +80,21 @@ Module Hilfe
                End Sub
     End Function
 
-    ''' <summary>A new user: the saved settings are gone, so the terms show at the next start.</summary>
+    ''' <summary>As at a new start of the program: My.Settings reads the saved settings anew.</summary>
+    Sub NeuerStart()
+        GetType(QSL_Kartendrucken.My.MySettings).GetField("defaultInstance", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(
+            Nothing, Configuration.SettingsBase.Synchronized(New QSL_Kartendrucken.My.MySettings()))
+    End Sub
+
+    ''' <summary>A new user: no saved settings of this test run, so the terms show at the next start.</summary>
     Sub NeuerBenutzer()
-        QSL_Kartendrucken.My.Settings.Reset()
+        Dim ordner = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+        If IO.Directory.Exists(ordner) Then
+            For Each gesichert In IO.Directory.GetFiles(ordner, "user.config", IO.SearchOption.AllDirectories).Where(Function(d) d.Contains("QSLKartendrucken.Tests"))
+                IO.File.Delete(gesichert)
+            Next
+        End If
+        NeuerStart()
     End Sub
 
     ''' <summary>

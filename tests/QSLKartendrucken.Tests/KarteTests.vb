@@ -88,7 +88,7 @@ Public Class KarteTests
                                 Knopf(f, "Einstellungen").PerformClick()
                             End Sub))
         Assert.Equal(" es ist das Layout  Mein Layout  eingestellt", layoutName)
-        QSL_Kartendrucken.My.Settings.Reload()
+        NeuerStart()
         With QSL_Kartendrucken.My.Settings
             Assert.Equal({"Mein Layout", "25", "True", "MySigInfo"}, {.Name, CStr(.RufzX), CStr(.QSO), .Text1Text})
         End With

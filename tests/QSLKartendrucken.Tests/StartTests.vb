@@ -32,9 +32,19 @@ Public Class StartTests
                     S("ADIF-Datei auswählen", Klick("Cancel")),
                     S("Start", Klick("Ende")))
         Assert.Equal("PDF", QSL_Kartendrucken.My.Settings.Ducker)
-        QSL_Kartendrucken.My.Settings.Reload()
+        NeuerStart()
         Programm(S("Start", Sub(f) gezeigt = CType(f, Start).ComboBox1.Text),
                  S("Start", Klick("Ende")))
         Assert.Equal("PDF", gezeigt)
+    End Sub
+
+    <Fact>
+    Sub Die_Farben_kommen_beim_nächsten_Start_wieder()
+        ErsterStart(S("Start", Klick("Ende")))
+        NeuerStart()
+        With QSL_Kartendrucken.My.Settings
+            Assert.Equal({Color.Black.ToArgb(), Color.Black.ToArgb(), Color.Black.ToArgb(), Color.Black.ToArgb()},
+                         {.RufzFarbe.ToArgb(), .WerteFarbe.ToArgb(), .Text1Farbe.ToArgb(), .Text2Farbe.ToArgb()})
+        End With
     End Sub
 End Class
