@@ -25,10 +25,7 @@ Public Class StartTests
     <Fact>
     Sub Der_gewählte_Drucker_wird_gesichert_und_beim_nächsten_Start_gezeigt()
         Dim gezeigt As String = Nothing
-        ErsterStart(S("Start", Sub(f)
-                                   CType(f, Start).ComboBox1.Text = "PDF"
-                                   Knopf(f, "Karte").PerformClick()
-                               End Sub),
+        ErsterStart(S("Start", MitPdf("Karte")),
                     S("ADIF-Datei auswählen", Klick("Cancel")),
                     S("Start", Klick("Ende")))
         Assert.Equal("PDF", QSL_Kartendrucken.My.Settings.Ducker)
