@@ -25,15 +25,14 @@ Module Functionen
 
         For Zaehl = 0 To Daten.LongCount - 1
             If Daten(Zaehl) = "<EOH>" Then        'Prüft ob Auswertedaten und nimmt die Schleifenzahl des Auswertedatenanfangs auf um diese später zu überspringen
-                ' Records start two lines after the <EOH> line, so the line right after <EOH> is
-                ' never read.
-                Kopf = Zaehl + 2
+                ' Records start on the line after the <EOH> line; a blank line there joins as nothing.
+                Kopf = Zaehl + 1
                 Exit For
             End If
         Next
 
         Werte.Falsche = True
-        ' Kopf is at least 2 once <EOH> is found, so 0 can only mean no header end was found.
+        ' Kopf is at least 1 once <EOH> is found, so 0 can only mean no header end was found.
         ' Falsche stays True only for a valid file.
         If Kopf = 0 Then
             MsgBox("Sie haben eine ungültige Datei ausgewählt!", MsgBoxStyle.OkCancel, "ACHTUNG")
@@ -47,9 +46,8 @@ Module Functionen
         For Zaehl = Kopf To Daten.Count - 1
             ' Lines are joined without a separator until the record's closing line.
             AuswerteDaten(Zaehl2) = AuswerteDaten(Zaehl2) & Daten(Zaehl)
-            ' Only a line with <EOR> after its first character ends a record; a line starting with
-            ' <EOR> does not.
-            If Daten(Zaehl).IndexOf("<EOR>") > 0 Then
+            ' A line holding <EOR> anywhere ends a record.
+            If Daten(Zaehl).IndexOf("<EOR>") >= 0 Then
                 Zaehl2 += 1
                 ReDim Preserve AuswerteDaten(Zaehl2)
             End If
@@ -76,7 +74,7 @@ Module Functionen
                 AuswerteBreak2 = AuswerteBreak(Zaehl2).Split(">")  ' Aufteilung der Daten auf ">"
                 ' A tag such as "call:5" is matched by its name before the colon only.
                 Tag = AuswerteBreak2(0).Split(":")(0)
-                Eintrag = AuswerteBreak2(1)             'nötige Einträge in Variablen überschreiben
+                Eintrag = AuswerteBreak2(1).Trim()      'nötige Einträge in Variablen überschreiben
                 Select Case Tag                         'Eintrag bei richtigem Tag zuordnen
                     Case "call"
                         Werte.Druckdaten(Zaehl).Rufzeichen = Eintrag
@@ -115,7 +113,7 @@ Module Functionen
         FreqinBand = Werte.Druckdaten(vo).Frequenz
         If FreqinBand = "" Then Exit Function
         ' Ranges are in MHz. A frequency outside every range is returned as its own text.
-        Select Case Convert.ToSingle(FreqinBand)
+        Select Case Convert.ToSingle(FreqinBand, Globalization.CultureInfo.InvariantCulture)
             Case 28 To 29.7
                 FreqinBand = "10m"
             Case 24.8 To 24.99

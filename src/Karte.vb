@@ -85,8 +85,8 @@ Public Class Karte
                 Text1Wert = My.Settings.Text1Text
         End Select
 
-        ' Uses the shared value font but its own colour setting.
-        If My.Settings.Text1 = True Then e.Graphics.DrawString(Text1Wert, My.Settings.WerteFond, New SolidBrush(My.Settings.Text1Farbe), My.Settings.Text1X, My.Settings.Text1Y)
+        ' Uses its own font and colour setting.
+        If My.Settings.Text1 = True Then e.Graphics.DrawString(Text1Wert, My.Settings.Text1Fond, New SolidBrush(My.Settings.Text1Farbe), My.Settings.Text1X, My.Settings.Text1Y)
         Dim Text2Wert As String
 
         Select Case My.Settings.Text2Text
@@ -102,7 +102,7 @@ Public Class Karte
                 Text2Wert = My.Settings.Text2Text
         End Select
 
-        If My.Settings.Text2 = True Then e.Graphics.DrawString(Text2Wert, My.Settings.WerteFond, New SolidBrush(My.Settings.Text2Farbe), My.Settings.Text2X, My.Settings.Text2Y)
+        If My.Settings.Text2 = True Then e.Graphics.DrawString(Text2Wert, My.Settings.Text2Fond, New SolidBrush(My.Settings.Text2Farbe), My.Settings.Text2X, My.Settings.Text2Y)
 
     End Sub
 
