@@ -53,8 +53,11 @@ Module Hilfe
         Return If(IO.Directory.Exists(ordner), IO.Directory.GetFiles(ordner, "*.pdf"), New String() {})
     End Function
 
-    ''' <summary>Waits for the queue to write as many PDFs beside those there before; returns their texts.</summary>
-    Function NeuePdfTexte(vorher As String(), anzahl As Integer) As String()
+    ''' <summary>
+    ''' Waits for the queue to write as many PDFs beside those there before; returns their texts,
+    ''' read by pdftotext with the given option (-bbox: each word with its box).
+    ''' </summary>
+    Function NeuePdfTexte(vorher As String(), anzahl As Integer, Optional schalter As String = "") As String()
         Dim neu As String() = {}
         For i = 1 To 120
             Thread.Sleep(500)
@@ -65,7 +68,7 @@ Module Hilfe
         Thread.Sleep(2000)
         neu = Pdfs().Except(vorher).ToArray()
         Return neu.Select(Function(p)
-                              Dim pdftotext = Process.Start(New ProcessStartInfo("pdftotext", """" & p & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                              Dim pdftotext = Process.Start(New ProcessStartInfo("pdftotext", schalter & " """ & p & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                               Dim text = pdftotext.StandardOutput.ReadToEnd()
                               pdftotext.WaitForExit()
                               Return text

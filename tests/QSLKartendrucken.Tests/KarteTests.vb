@@ -2,12 +2,13 @@ Imports System.Drawing.Printing
 Imports QSL_Kartendrucken
 
 Public Class KarteTests
-    ' Three contacts, one field a line as many logs write them; the third has no freq, the first no band.
-    Const Log As String = "Testlog" & vbLf & "<adif_ver:5>3.1.0" & vbLf & "<EOH>" & vbLf & vbLf &
+    ' Three contacts: the first right after <EOH>, one field a line and <EOR> on a line of its own, with
+    ' no band; the second with blanks between fields; the third with no freq.
+    Const Log As String = "Testlog" & vbLf & "<adif_ver:5>3.1.0" & vbLf & "<EOH>" & vbLf &
         "<call:5>DL1AB" & vbLf & "<qso_date:8>20240315" & vbLf & "<time_on:6>143000" & vbLf & "<freq:9>14.074000" & vbLf &
         "<mode:3>FT8" & vbLf & "<rst_sent:3>-10" & vbLf & "<my_gridsquare:6>JO62QM" & vbLf & "<my_sig:4>POTA" & vbLf &
-        "<my_siginfo:7>DE-0001" & vbLf & "<operator:5>DK0XX" & vbLf & "<qsl_rcvd:1>N<EOR>" & vbLf &
-        "<call:6>OE3XYZ<qso_date:8>20240316<time_on:4>0815<band:3>40m<freq:5>7.074<mode:2>CW<rst_sent:3>599<my_siginfo:7>DE-0002 <EOR>" & vbLf &
+        "<my_siginfo:7>DE-0001" & vbLf & "<operator:5>DK0XX" & vbLf & "<qsl_rcvd:1>N" & vbLf & "<EOR>" & vbLf &
+        "<call:6>OE3XYZ <qso_date:8>20240316 <time_on:4>0815 <band:3>40m <freq:5>7.074 <mode:2>CW <rst_sent:3>599 <my_siginfo:7>DE-0002 <EOR>" & vbLf &
         "<call:5>G4ABC<qso_date:8>20240317<time_on:4>1900<band:3>20m<mode:3>SSB<rst_sent:2>59<my_siginfo:7>DE-0003 <EOR>" & vbLf
 
     <Fact>
@@ -132,8 +133,8 @@ Public Class KarteTests
         Assert.Equal("", QSL_Kartendrucken.My.Settings.Kartenort)
     End Sub
     ''' <summary>
-    ''' Prints the log on the PDF queue with the given frequency/band choice and free texts; returns
-    ''' each card's text by its call sign.
+    ''' Prints the log on the PDF queue with the given frequency/band choice and free texts, Text1 in
+    ''' 24 pt; returns each card's words with their boxes by its call sign.
     ''' </summary>
     Private Function PdfKarten(frequenz As Boolean, text1 As String, text2 As String) As Dictionary(Of String, String)
         Dim vorher = Pdfs()
@@ -150,11 +151,12 @@ Public Class KarteTests
                                             k.txtText1.Text = text1
                                             k.chkTxt2.Checked = True
                                             k.txtText2.Text = text2
+                                            QSL_Kartendrucken.My.Settings.Text1Fond = New Font("Arial", 24)
                                             Knopf(f, "Übernehmen").PerformClick()
                                         End Sub),
                     S("Karte", Klick("Drucken")),
                     S("Start", Klick("Ende")))
-        Dim texte = NeuePdfTexte(vorher, 3)
+        Dim texte = NeuePdfTexte(vorher, 3, "-bbox")
         Assert.Equal(3, texte.Length)
         Return {"DL1AB", "OE3XYZ", "G4ABC"}.ToDictionary(Function(r) r, Function(r) texte.Single(Function(t) t.Contains(r)))
     End Function
@@ -166,9 +168,18 @@ Public Class KarteTests
             Assert.Contains(teil, karten("DL1AB"))
         Next
         Assert.Contains("7.074", karten("OE3XYZ"))
+        ' Text1 in its own font of 24 pt, Text2 in the value font of 10 pt.
+        Assert.InRange(Höhe(karten("DL1AB"), "DE-0001"), 20, 30)
+        Assert.InRange(Höhe(karten("DL1AB"), "VY73"), 8, 13)
         ' No freq in the log: the band's frequency.
         Assert.Contains("14.00", karten("G4ABC"))
     End Sub
+
+    ''' <summary>The height in points of the word's box on a page read by pdftotext -bbox.</summary>
+    Private Function Höhe(seite As String, wort As String) As Double
+        Dim box = Text.RegularExpressions.Regex.Match(seite, "yMin=""([\d.]+)"" xMax=""[\d.]+"" yMax=""([\d.]+)"">" & wort & "<")
+        Return Val(box.Groups(2).Value) - Val(box.Groups(1).Value)
+    End Function
 
     <Fact>
     Sub Band_und_die_Schlüsselwörter_Operator_und_MyGrid()
@@ -182,10 +193,18 @@ Public Class KarteTests
     End Sub
 
     <Fact>
-    Sub FreqinBand_und_BandinFreq_lassen_Unbekanntes_stehen()
-        Druckdaten = {New Werte.QSODaten With {.Frequenz = "", .Band = "15m"}, New Werte.QSODaten With {.Frequenz = "4.000", .Band = "99m"}}
+    Sub FreqinBand_und_BandinFreq_lassen_Unbekanntes_stehen_und_lesen_den_Punkt_auch_deutsch()
+        Druckdaten = {New Werte.QSODaten With {.Frequenz = "", .Band = "15m"}, New Werte.QSODaten With {.Frequenz = "4.000", .Band = "99m"},
+                      New Werte.QSODaten With {.Frequenz = "3.573"}}
         Assert.Equal("", FreqinBand(0))
         Assert.Equal("4.000", FreqinBand(1))
         Assert.Equal("99m", BandinFreq(1))
+        Dim kultur = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Equal("80m", FreqinBand(2))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = kultur
+        End Try
     End Sub
 End Class
