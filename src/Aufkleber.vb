@@ -59,6 +59,11 @@ Public Class Aufkleber
                 GoTo Ende
             End If
         End If
+        ' 827 x 1169 are hundredths of an inch, 8.27 x 11.69 in, which is the A4 size of 210 x 297
+        ' mm.
+        AufkleberDruck.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize("A4", 827, 1169)
+        ' The printer is taken from the saved setting My.Settings.Ducker before the first sheet.
+        AufkleberDruck.DefaultPageSettings.PrinterSettings.PrinterName = My.Settings.Ducker
         ' The first sheet starts at the free label AufklAnz + 1 with the file's first record.
         ' Resetting AufklAnz afterwards makes every further sheet start at its first label.
         AufklStart = 0
@@ -69,8 +74,8 @@ Public Class Aufkleber
         For a As Integer = 1 To weitereBoegen
             AufkleberDruck.Print()
             ' The loop can end early, before all announced sheets are printed, when AufklStart has
-            ' moved past Druckdaten.Length.
-            If AufklStart > Druckdaten.Length Then
+            ' moved past the last record.
+            If AufklStart >= Druckdaten.Length Then
                 Exit For
             End If
         Next
@@ -100,11 +105,6 @@ Ende:
         ' and 7 rows at y 0, 42, 84, 126, 168, 210 and 252. Rows are 42 mm apart, and 3 x 7 gives
         ' the 21 labels.
         e.Graphics.PageUnit = GraphicsUnit.Millimeter
-        ' 827 x 1169 are hundredths of an inch, 8.27 x 11.69 in, which is the A4 size of 210 x 297
-        ' mm.
-        AufkleberDruck.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize("A4", 827, 1169)
-        ' The printer is taken from the saved setting My.Settings.Ducker on every page.
-        AufkleberDruck.DefaultPageSettings.PrinterSettings.PrinterName = My.Settings.Ducker
         ' AufklAnz counts the labels already used on the current sheet, and the jump resumes at
         ' label AufklAnz + 1. A value of 0, or anything outside 1 to 20, matches no case and
         ' starts at the first label.
@@ -173,8 +173,8 @@ Ende:
         e.Graphics.DrawLine(New Pen(farbeText, 0), 180, 269, 180, 282)
         e.Graphics.DrawLine(New Pen(farbeText, 0), 195, 269, 195, 282)
         e.Graphics.DrawRectangle(New Pen(farbeText, 0), 140, 264, 63, 18)
-        ' On the last record the jump skips the increment, so AufklStart stays on that last index
-        ' once printing stops.
+        ' On the last record the jump goes to Ende, whose increment moves AufklStart past it to
+        ' Druckdaten.Length.
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -578,10 +578,14 @@ Platz21:
         e.Graphics.DrawLine(New Pen(farbeText, 0), 40, 12, 40, 30)
         e.Graphics.DrawLine(New Pen(farbeText, 0), 55, 12, 55, 30)
         e.Graphics.DrawRectangle(New Pen(farbeText, 0), 0, 12, 63, 18)
-        ' After the 21st label AufklStart always advances, so the next sheet begins with the
-        ' following record.
-        AufklStart = AufklStart + 1
 Ende:
+        ' After the 21st label or the last record AufklStart always advances, so the next sheet
+        ' begins with the following record.
+        AufklStart = AufklStart + 1
+        grossFont.Dispose()
+        feinFont.Dispose()
+        grossBrush.Dispose()
+        feinBrush.Dispose()
     End Sub
 
     ''' <summary>

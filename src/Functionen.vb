@@ -87,9 +87,9 @@ Module Functionen
                     Case "band"
                         Werte.Druckdaten(Zaehl).Band = Eintrag
                     Case "freq"
-                        ' Keeps three decimals, e.g. 14.07400 becomes 14.074. This needs a point
-                        ' and at least three digits after it.
-                        Dim fre As String = Eintrag.Split(".")(1).Substring(0, 3)
+                        ' Keeps three decimals, e.g. 14.07400 becomes 14.074; missing ones are
+                        ' filled with 0, so 7.1 and 7 become 7.100 and 7.000.
+                        Dim fre As String = (Eintrag & ".").Split(".")(1).PadRight(3, "0"c).Substring(0, 3)
                         Werte.Druckdaten(Zaehl).Frequenz = Eintrag.Split(".")(0) & "." & fre
                     Case "qsl_rcvd"
                         Werte.Druckdaten(Zaehl).QSLan = Eintrag
@@ -159,11 +159,13 @@ Module Functionen
             Case "40m"
                 BandinFreq = "7.000"
             Case "30m"
-                BandinFreq = "10.00"
+                BandinFreq = "10.10"
             Case "20m"
                 BandinFreq = "14.00"
             Case "17m"
                 BandinFreq = "18.00"
+            Case "15m"
+                BandinFreq = "21.00"
             Case "12m"
                 BandinFreq = "24.80"
             Case "10m"

@@ -102,78 +102,79 @@ Module LadenundSichern
         Dim LFC As String
         ' Open throws if the file does not exist.
         Dim fs As New IO.FileStream(My.Settings.Kartenort, IO.FileMode.Open)
-        Dim s As New IO.BinaryReader(fs)
+        ' Using closes the reader and the file also when a read throws.
+        Using s As New IO.BinaryReader(fs)
 
-        ' A short or foreign file throws partway through. Settings assigned before that point keep
-        ' their new values.
-        LF = s.ReadString()
+            ' A short or foreign file throws partway through. Settings assigned before that point keep
+            ' their new values.
+            LF = s.ReadString()
 
-        My.Settings.RufzFond = CType(ComponentModel.TypeDescriptor.GetConverter(GetType(Font)).ConvertFromString(LF), Font)
-        LF = s.ReadString()
-        My.Settings.WerteFond = CType(ComponentModel.TypeDescriptor.GetConverter(GetType(Font)).ConvertFromString(LF), Font)
-        LF = s.ReadString()
-        My.Settings.Text1Fond = CType(ComponentModel.TypeDescriptor.GetConverter(GetType(Font)).ConvertFromString(LF), Font)
-        LF = s.ReadString()
-        My.Settings.Text2Fond = CType(ComponentModel.TypeDescriptor.GetConverter(GetType(Font)).ConvertFromString(LF), Font)
+            My.Settings.RufzFond = CType(ComponentModel.TypeDescriptor.GetConverter(GetType(Font)).ConvertFromString(LF), Font)
+            LF = s.ReadString()
+            My.Settings.WerteFond = CType(ComponentModel.TypeDescriptor.GetConverter(GetType(Font)).ConvertFromString(LF), Font)
+            LF = s.ReadString()
+            My.Settings.Text1Fond = CType(ComponentModel.TypeDescriptor.GetConverter(GetType(Font)).ConvertFromString(LF), Font)
+            LF = s.ReadString()
+            My.Settings.Text2Fond = CType(ComponentModel.TypeDescriptor.GetConverter(GetType(Font)).ConvertFromString(LF), Font)
 
 
-        LFC = s.ReadString()
-        My.Settings.RufzFarbe = CType(FarbeConv.ConvertFromString(LFC), Color)
-        LFC = s.ReadString()
-        My.Settings.WerteFarbe = CType(FarbeConv.ConvertFromString(LFC), Color)
-        LFC = s.ReadString()
-        My.Settings.Text1Farbe = CType(FarbeConv.ConvertFromString(LFC), Color)
-        LFC = s.ReadString()
-        My.Settings.Text2Farbe = CType(FarbeConv.ConvertFromString(LFC), Color)
+            LFC = s.ReadString()
+            My.Settings.RufzFarbe = CType(FarbeConv.ConvertFromString(LFC), Color)
+            LFC = s.ReadString()
+            My.Settings.WerteFarbe = CType(FarbeConv.ConvertFromString(LFC), Color)
+            LFC = s.ReadString()
+            My.Settings.Text1Farbe = CType(FarbeConv.ConvertFromString(LFC), Color)
+            LFC = s.ReadString()
+            My.Settings.Text2Farbe = CType(FarbeConv.ConvertFromString(LFC), Color)
 
-        My.Settings.Rufz = s.ReadBoolean
-        My.Settings.RufzX = s.ReadInt32()
-        My.Settings.RufzY = s.ReadInt32()
-        My.Settings.Datum = s.ReadBoolean()
-        My.Settings.DatumX = s.ReadInt32()
-        My.Settings.DatumY = s.ReadInt32()
-        My.Settings.Zeit = s.ReadBoolean()
-        My.Settings.ZeitX = s.ReadInt32()
-        My.Settings.ZeitY = s.ReadInt32()
-        My.Settings.Mode = s.ReadBoolean()
-        My.Settings.ModeX = s.ReadInt32()
-        My.Settings.ModeY = s.ReadInt32()
-        My.Settings.Frequenz = s.ReadBoolean()
-        My.Settings.FreqX = s.ReadInt32()
-        My.Settings.FreqY = s.ReadInt32()
-        My.Settings.RST = s.ReadBoolean()
-        My.Settings.RSTX = s.ReadInt32()
-        My.Settings.RSTY = s.ReadInt32()
-        My.Settings.QSO = s.ReadBoolean()
-        My.Settings.QSOX = s.ReadInt32()
-        My.Settings.QSOY = s.ReadInt32()
-        My.Settings.SWL = s.ReadBoolean()
-        My.Settings.SWLX = s.ReadInt32()
-        My.Settings.SWLY = s.ReadInt32()
-        My.Settings.PSE = s.ReadBoolean()
-        My.Settings.PSEX = s.ReadInt32()
-        My.Settings.PSEY = s.ReadInt32()
-        My.Settings.TNX = s.ReadBoolean()
-        My.Settings.TNXX = s.ReadInt32()
-        My.Settings.TNXY = s.ReadInt32()
+            My.Settings.Rufz = s.ReadBoolean
+            My.Settings.RufzX = s.ReadInt32()
+            My.Settings.RufzY = s.ReadInt32()
+            My.Settings.Datum = s.ReadBoolean()
+            My.Settings.DatumX = s.ReadInt32()
+            My.Settings.DatumY = s.ReadInt32()
+            My.Settings.Zeit = s.ReadBoolean()
+            My.Settings.ZeitX = s.ReadInt32()
+            My.Settings.ZeitY = s.ReadInt32()
+            My.Settings.Mode = s.ReadBoolean()
+            My.Settings.ModeX = s.ReadInt32()
+            My.Settings.ModeY = s.ReadInt32()
+            My.Settings.Frequenz = s.ReadBoolean()
+            My.Settings.FreqX = s.ReadInt32()
+            My.Settings.FreqY = s.ReadInt32()
+            My.Settings.RST = s.ReadBoolean()
+            My.Settings.RSTX = s.ReadInt32()
+            My.Settings.RSTY = s.ReadInt32()
+            My.Settings.QSO = s.ReadBoolean()
+            My.Settings.QSOX = s.ReadInt32()
+            My.Settings.QSOY = s.ReadInt32()
+            My.Settings.SWL = s.ReadBoolean()
+            My.Settings.SWLX = s.ReadInt32()
+            My.Settings.SWLY = s.ReadInt32()
+            My.Settings.PSE = s.ReadBoolean()
+            My.Settings.PSEX = s.ReadInt32()
+            My.Settings.PSEY = s.ReadInt32()
+            My.Settings.TNX = s.ReadBoolean()
+            My.Settings.TNXX = s.ReadInt32()
+            My.Settings.TNXY = s.ReadInt32()
 
-        My.Settings.Mobil = s.ReadBoolean
-        My.Settings.MobilX = s.ReadInt32
-        My.Settings.MobilY = s.ReadInt32
-        My.Settings.Portabel = s.ReadBoolean
-        My.Settings.PortabelX = s.ReadInt32
-        My.Settings.PortabelY = s.ReadInt32
+            My.Settings.Mobil = s.ReadBoolean
+            My.Settings.MobilX = s.ReadInt32
+            My.Settings.MobilY = s.ReadInt32
+            My.Settings.Portabel = s.ReadBoolean
+            My.Settings.PortabelX = s.ReadInt32
+            My.Settings.PortabelY = s.ReadInt32
 
-        My.Settings.Text1 = s.ReadBoolean
-        My.Settings.Text1X = s.ReadInt32
-        My.Settings.Text1Y = s.ReadInt32
-        My.Settings.Text2 = s.ReadBoolean
-        My.Settings.Text2X = s.ReadInt32
-        My.Settings.Text2Y = s.ReadInt32
-        My.Settings.Text1Text = s.ReadString
-        My.Settings.Text2Text = s.ReadString
+            My.Settings.Text1 = s.ReadBoolean
+            My.Settings.Text1X = s.ReadInt32
+            My.Settings.Text1Y = s.ReadInt32
+            My.Settings.Text2 = s.ReadBoolean
+            My.Settings.Text2X = s.ReadInt32
+            My.Settings.Text2Y = s.ReadInt32
+            My.Settings.Text1Text = s.ReadString
+            My.Settings.Text2Text = s.ReadString
 
-        s.Close()
+        End Using
 
     End Sub
 

@@ -208,179 +208,179 @@ Public Class frmKartendaten
     End Sub
 
     ''' <summary>
-    ''' Empty text returns without saving, so clearing the box keeps the last stored coordinate and
-    ''' does not reset it to 0. CInt requires the text to be a whole number that fits in an Integer,
-    ''' 2147483647 at most. "0042" becomes 42, and an eleven-digit entry overflows. The digit-only
-    ''' KeyPress filter covers typed keys only, not text pasted through the context menu.
+    ''' Text that is not a whole number fitting in an Integer, 2147483647 at most, returns without
+    ''' saving, so clearing the box or an eleven-digit entry keeps the last stored coordinate and
+    ''' does not reset it to 0. "0042" becomes 42. The digit-only KeyPress filter covers typed keys
+    ''' only, not text pasted through the context menu.
     ''' </summary>
     Private Sub txtRfzX_TextChanged(sender As Object, e As EventArgs) Handles txtRfzX.TextChanged
-        If txtRfzX.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtRfzX.Text, Nothing) Then Exit Sub
         My.Settings.RufzX = CInt(txtRfzX.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtRfzY_TextChanged(sender As Object, e As EventArgs) Handles txtRfzY.TextChanged
-        If txtRfzY.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtRfzY.Text, Nothing) Then Exit Sub
         My.Settings.RufzY = CInt(txtRfzY.Text)
         My.Settings.Save()
     End Sub
 
     ''' <summary>
-    ''' Every X/Y handler below follows the same rule as txtRfzX_TextChanged. An empty box keeps the
-    ''' old value, and anything else goes through CInt and Save().
+    ''' Every X/Y handler below follows the same rule as txtRfzX_TextChanged. An empty box or a
+    ''' number too large keeps the old value, and anything else goes through CInt and Save().
     ''' </summary>
     Private Sub txtDatX_TextChanged(sender As Object, e As EventArgs) Handles txtDatX.TextChanged
-        If txtDatX.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtDatX.Text, Nothing) Then Exit Sub
         My.Settings.DatumX = CInt(txtDatX.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtDatY_TextChanged(sender As Object, e As EventArgs) Handles txtDatY.TextChanged
-        If txtDatY.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtDatY.Text, Nothing) Then Exit Sub
         My.Settings.DatumY = CInt(txtDatY.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtZeitX_TextChanged(sender As Object, e As EventArgs) Handles txtZeitX.TextChanged
-        If txtZeitX.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtZeitX.Text, Nothing) Then Exit Sub
         My.Settings.ZeitX = CInt(txtZeitX.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtZeitY_TextChanged(sender As Object, e As EventArgs) Handles txtZeitY.TextChanged
-        If txtZeitY.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtZeitY.Text, Nothing) Then Exit Sub
         My.Settings.ZeitY = CInt(txtZeitY.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtModX_TextChanged(sender As Object, e As EventArgs) Handles txtModX.TextChanged
-        If txtModX.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtModX.Text, Nothing) Then Exit Sub
         My.Settings.ModeX = CInt(txtModX.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtModY_TextChanged(sender As Object, e As EventArgs) Handles txtModY.TextChanged
-        If txtModY.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtModY.Text, Nothing) Then Exit Sub
         My.Settings.ModeY = CInt(txtModY.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtFrqX_TextChanged(sender As Object, e As EventArgs) Handles txtFrqX.TextChanged
-        If txtFrqX.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtFrqX.Text, Nothing) Then Exit Sub
         My.Settings.FreqX = CInt(txtFrqX.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtFrqY_TextChanged(sender As Object, e As EventArgs) Handles txtFrqY.TextChanged
-        If txtFrqY.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtFrqY.Text, Nothing) Then Exit Sub
         My.Settings.FreqY = CInt(txtFrqY.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtRSTX_TextChanged(sender As Object, e As EventArgs) Handles txtRSTX.TextChanged
-        If txtRSTX.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtRSTX.Text, Nothing) Then Exit Sub
         My.Settings.RSTX = CInt(txtRSTX.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtRSTY_TextChanged(sender As Object, e As EventArgs) Handles txtRSTY.TextChanged
-        If txtRSTY.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtRSTY.Text, Nothing) Then Exit Sub
         My.Settings.RSTY = CInt(txtRSTY.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtQSOX_TextChanged(sender As Object, e As EventArgs) Handles txtQSOX.TextChanged
-        If txtQSOX.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtQSOX.Text, Nothing) Then Exit Sub
         My.Settings.QSOX = CInt(txtQSOX.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtQSOY_TextChanged(sender As Object, e As EventArgs) Handles txtQSOY.TextChanged
-        If txtQSOY.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtQSOY.Text, Nothing) Then Exit Sub
         My.Settings.QSOY = CInt(txtQSOY.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtSWLX_TextChanged(sender As Object, e As EventArgs) Handles txtSWLX.TextChanged
-        If txtSWLX.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtSWLX.Text, Nothing) Then Exit Sub
         My.Settings.SWLX = CInt(txtSWLX.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtSWLY_TextChanged(sender As Object, e As EventArgs) Handles txtSWLY.TextChanged
-        If txtSWLY.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtSWLY.Text, Nothing) Then Exit Sub
         My.Settings.SWLY = CInt(txtSWLY.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtPSEX_TextChanged(sender As Object, e As EventArgs) Handles txtPSEX.TextChanged
-        If txtPSEX.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtPSEX.Text, Nothing) Then Exit Sub
         My.Settings.PSEX = CInt(txtPSEX.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtPSEY_TextChanged(sender As Object, e As EventArgs) Handles txtPSEY.TextChanged
-        If txtPSEY.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtPSEY.Text, Nothing) Then Exit Sub
         My.Settings.PSEY = CInt(txtPSEY.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtTNXX_TextChanged(sender As Object, e As EventArgs) Handles txtTNXX.TextChanged
-        If txtTNXX.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtTNXX.Text, Nothing) Then Exit Sub
         My.Settings.TNXX = CInt(txtTNXX.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtTNXY_TextChanged(sender As Object, e As EventArgs) Handles txtTNXY.TextChanged
-        If txtTNXY.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtTNXY.Text, Nothing) Then Exit Sub
         My.Settings.TNXY = CInt(txtTNXY.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtTex1X_TextChanged(sender As Object, e As EventArgs) Handles txtTex1X.TextChanged
-        If txtTex1X.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtTex1X.Text, Nothing) Then Exit Sub
         My.Settings.Text1X = CInt(txtTex1X.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtTxt1Y_TextChanged(sender As Object, e As EventArgs) Handles txtTxt1Y.TextChanged
-        If txtTxt1Y.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtTxt1Y.Text, Nothing) Then Exit Sub
         My.Settings.Text1Y = CInt(txtTxt1Y.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtTxt2X_TextChanged(sender As Object, e As EventArgs) Handles txtTxt2X.TextChanged
-        If txtTxt2X.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtTxt2X.Text, Nothing) Then Exit Sub
         My.Settings.Text2X = CInt(txtTxt2X.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtTXt2Y_TextChanged(sender As Object, e As EventArgs) Handles txtTXt2Y.TextChanged
-        If txtTXt2Y.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtTXt2Y.Text, Nothing) Then Exit Sub
         My.Settings.Text2Y = CInt(txtTXt2Y.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtmobilX_TextChanged(sender As Object, e As EventArgs) Handles txtmobilX.TextChanged
-        If txtmobilX.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtmobilX.Text, Nothing) Then Exit Sub
         My.Settings.MobilX = CInt(txtmobilX.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtMobilY_TextChanged(sender As Object, e As EventArgs) Handles txtMobilY.TextChanged
-        If txtMobilY.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtMobilY.Text, Nothing) Then Exit Sub
         My.Settings.MobilY = CInt(txtMobilY.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtPortabelX_TextChanged(sender As Object, e As EventArgs) Handles txtPortabelX.TextChanged
-        If txtPortabelX.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtPortabelX.Text, Nothing) Then Exit Sub
         My.Settings.PortabelX = CInt(txtPortabelX.Text)
         My.Settings.Save()
     End Sub
 
     Private Sub txtportabelY_TextChanged(sender As Object, e As EventArgs) Handles txtportabelY.TextChanged
-        If txtportabelY.Text = "" Then Exit Sub
+        If Not Integer.TryParse(txtportabelY.Text, Nothing) Then Exit Sub
         My.Settings.PortabelY = CInt(txtportabelY.Text)
         My.Settings.Save()
     End Sub
@@ -484,7 +484,12 @@ Public Class frmKartendaten
                     ' Kartenort changes only after the overwrite question is confirmed. Declining
                     ' leaves both the stored path and the settings as they were.
                     My.Settings.Kartenort = OpenFileDialog1.FileName
-                    KartenDatenLaden()
+                    ' A short or foreign file ends in a message, not in the end of the program.
+                    Try
+                        KartenDatenLaden()
+                    Catch ex As Exception
+                        MsgBox("Sie haben eine ungültige Datei ausgewählt!", MsgBoxStyle.OkOnly, "ACHTUNG")
+                    End Try
                 End If
             Case MsgBoxResult.Cancel
                 Exit Sub
@@ -500,14 +505,14 @@ Public Class frmKartendaten
     End Sub
 
     ''' <summary>
-    ''' Only '0' through '9' get through. Every other character is dropped by e.Handled, including
-    ''' '-', so a typed coordinate is never negative. The Delete key raises no KeyPress and is not
-    ''' affected.
+    ''' Only '0' through '9' and Backspace get through. Every other character is dropped by
+    ''' e.Handled, including '-', so a typed coordinate is never negative. The Delete key raises no
+    ''' KeyPress and is not affected.
     ''' </summary>
     Private Sub txtRfzX_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtRfzX.KeyPress
 
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -519,7 +524,7 @@ Public Class frmKartendaten
     Private Sub txtRfzY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtRfzY.KeyPress
 
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -534,7 +539,7 @@ Public Class frmKartendaten
     ''' </summary>
     Private Sub txtRSTX_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtRSTX.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -545,7 +550,7 @@ Public Class frmKartendaten
 
     Private Sub txtRSTY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtRSTY.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -556,7 +561,7 @@ Public Class frmKartendaten
 
     Private Sub txtSWLX_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtSWLX.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -567,7 +572,7 @@ Public Class frmKartendaten
 
     Private Sub txtSWLY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtSWLY.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -578,7 +583,7 @@ Public Class frmKartendaten
 
     Private Sub txtTex1X_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtTex1X.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -589,7 +594,7 @@ Public Class frmKartendaten
 
     Private Sub txtTxt1Y_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtTxt1Y.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -600,7 +605,7 @@ Public Class frmKartendaten
 
     Private Sub txtTxt2X_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtTxt2X.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -611,7 +616,7 @@ Public Class frmKartendaten
 
     Private Sub txtTXt2Y_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtTXt2Y.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -622,7 +627,7 @@ Public Class frmKartendaten
 
     Private Sub txtTNXX_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtTNXX.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -633,7 +638,7 @@ Public Class frmKartendaten
 
     Private Sub txtTNXY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtTNXY.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -644,7 +649,7 @@ Public Class frmKartendaten
 
     Private Sub txtPortabelX_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtPortabelX.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -655,7 +660,7 @@ Public Class frmKartendaten
 
     Private Sub txtportabelY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtportabelY.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -666,7 +671,7 @@ Public Class frmKartendaten
 
     Private Sub txtmobilX_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtmobilX.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -677,7 +682,7 @@ Public Class frmKartendaten
 
     Private Sub txtMobilY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtMobilY.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -688,7 +693,7 @@ Public Class frmKartendaten
 
     Private Sub txtQSOX_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtQSOX.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -699,7 +704,7 @@ Public Class frmKartendaten
 
     Private Sub txtQSOY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtQSOY.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -710,7 +715,7 @@ Public Class frmKartendaten
 
     Private Sub txtPSEX_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtPSEX.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -721,7 +726,7 @@ Public Class frmKartendaten
 
     Private Sub txtPSEY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtPSEY.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -732,7 +737,7 @@ Public Class frmKartendaten
 
     Private Sub txtFrqX_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtFrqX.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -743,7 +748,7 @@ Public Class frmKartendaten
 
     Private Sub txtFrqY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtFrqY.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -754,7 +759,7 @@ Public Class frmKartendaten
 
     Private Sub txtModX_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtModX.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -765,7 +770,7 @@ Public Class frmKartendaten
 
     Private Sub txtModY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtModY.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -776,7 +781,7 @@ Public Class frmKartendaten
 
     Private Sub txtZeitX_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtZeitX.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -787,7 +792,7 @@ Public Class frmKartendaten
 
     Private Sub txtZeitY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtZeitY.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -798,7 +803,7 @@ Public Class frmKartendaten
 
     Private Sub txtDatX_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtDatX.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")
@@ -809,7 +814,7 @@ Public Class frmKartendaten
 
     Private Sub txtDatY_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtDatY.KeyPress
         Select Case e.KeyChar
-            Case "0"c To "9"c
+            Case "0"c To "9"c, ControlChars.Back
                 ' Keypress is perfectly fine
             Case Else
                 SendKeys.Send("")

@@ -13,12 +13,13 @@ Public Class AufkleberTests
     End Function
 
     ''' <summary>
-    ''' Lets Aufkleber print into a preview; counts the sheets and notes the record each sheet starts
-    ''' with, and the images of the sheets.
+    ''' Lets Aufkleber print into a preview; counts the sheets and notes the record and the printer
+    ''' each sheet starts with, and the images of the sheets.
     ''' </summary>
     Private Class Vorschau
         ReadOnly Formulare As New HashSet(Of Form)
         Public ReadOnly Anfänge As New List(Of Integer)
+        Public ReadOnly Drucker As New List(Of String)
         Public ReadOnly Bilder As New List(Of Image)
 
         Function Auf(f As Form) As Aufkleber
@@ -26,7 +27,10 @@ Public Class AufkleberTests
             If Formulare.Add(f) Then
                 Dim vorschau As New PreviewPrintController
                 a.AufkleberDruck.PrintController = vorschau
-                AddHandler a.AufkleberDruck.BeginPrint, Sub() Anfänge.Add(AufklStart)
+                AddHandler a.AufkleberDruck.BeginPrint, Sub()
+                                                            Anfänge.Add(AufklStart)
+                                                            Drucker.Add(a.AufkleberDruck.PrinterSettings.PrinterName)
+                                                        End Sub
                 AddHandler a.AufkleberDruck.EndPrint, Sub() Bilder.Add(CType(vorschau.GetPreviewPageInfo()(0).Image.Clone(), Image))
             End If
             Return a
@@ -38,10 +42,14 @@ Public Class AufkleberTests
     End Class
 
     <Fact>
-    Sub Wenige_Kontakte_füllen_einen_Bogen_und_Start_kehrt_zurück()
+    Sub Wenige_Kontakte_füllen_einen_Bogen_auf_dem_gewählten_Drucker_und_Start_kehrt_zurück()
         Dim druck As New Vorschau
         Dim anzahl As String = Nothing
-        ErsterStart(S("Start", MitPdf("Aufkleber")),
+        ' Zweiter is a second queue beside the default PDF.
+        ErsterStart(S("Start", Sub(f)
+                                   CType(f, Start).ComboBox1.Text = "Zweiter"
+                                   Knopf(f, "Aufkleber").PerformClick()
+                               End Sub),
                     S("ADIF-Datei auswählen", Datei(Log(3))),
                     S("Aufkleber", Sub(f)
                                        anzahl = CType(f, Aufkleber).Label1.Text
@@ -50,6 +58,7 @@ Public Class AufkleberTests
                     S("Start", Klick("Ende")))
         Assert.Equal("Es sind 3 Aufkleber zum drucken vorhanden", anzahl)
         Assert.Equal({0}, druck.Anfänge)
+        Assert.Equal({"Zweiter"}, druck.Drucker)
     End Sub
 
     <Fact>

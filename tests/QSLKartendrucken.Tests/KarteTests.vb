@@ -3,12 +3,12 @@ Imports QSL_Kartendrucken
 
 Public Class KarteTests
     ' Three contacts: the first right after <EOH>, one field a line and <EOR> on a line of its own, with
-    ' no band; the second with blanks between fields; the third with no freq.
+    ' no band; the second with blanks between fields and one decimal in freq; the third with no freq.
     Const Log As String = "Testlog" & vbLf & "<adif_ver:5>3.1.0" & vbLf & "<EOH>" & vbLf &
         "<call:5>DL1AB" & vbLf & "<qso_date:8>20240315" & vbLf & "<time_on:6>143000" & vbLf & "<freq:9>14.074000" & vbLf &
         "<mode:3>FT8" & vbLf & "<rst_sent:3>-10" & vbLf & "<my_gridsquare:6>JO62QM" & vbLf & "<my_sig:4>POTA" & vbLf &
         "<my_siginfo:7>DE-0001" & vbLf & "<operator:5>DK0XX" & vbLf & "<qsl_rcvd:1>N" & vbLf & "<EOR>" & vbLf &
-        "<call:6>OE3XYZ <qso_date:8>20240316 <time_on:4>0815 <band:3>40m <freq:5>7.074 <mode:2>CW <rst_sent:3>599 <my_siginfo:7>DE-0002 <EOR>" & vbLf &
+        "<call:6>OE3XYZ <qso_date:8>20240316 <time_on:4>0815 <band:3>40m <freq:3>7.1 <mode:2>CW <rst_sent:3>599 <my_siginfo:7>DE-0002 <EOR>" & vbLf &
         "<call:5>G4ABC<qso_date:8>20240317<time_on:4>1900<band:3>20m<mode:3>SSB<rst_sent:2>59<my_siginfo:7>DE-0003 <EOR>" & vbLf
 
     <Fact>
@@ -25,7 +25,7 @@ Public Class KarteTests
         Dim erster = Druckdaten(0)
         Assert.Equal({"DL1AB", "15.03.2024", "14:30", "14.074", "FT8", "-10", "JO62QM", "POTA", "DE-0001", "DK0XX", "N"},
                      {erster.Rufzeichen, erster.Datum, erster.Zeit, erster.Frequenz, erster.Mode, erster.RSTab, erster.MyGrid, erster.MySig, erster.MySigInfo, erster.Operat, erster.QSLan})
-        Assert.Equal({"OE3XYZ", "16.03.2024", "08:15", "40m", "7.074"}, {Druckdaten(1).Rufzeichen, Druckdaten(1).Datum, Druckdaten(1).Zeit, Druckdaten(1).Band, Druckdaten(1).Frequenz})
+        Assert.Equal({"OE3XYZ", "16.03.2024", "08:15", "40m", "7.100"}, {Druckdaten(1).Rufzeichen, Druckdaten(1).Datum, Druckdaten(1).Zeit, Druckdaten(1).Band, Druckdaten(1).Frequenz})
     End Sub
 
     <Fact>
@@ -78,6 +78,7 @@ Public Class KarteTests
                                          Dim k = CType(f, frmKartendaten)
                                          k.txtName.Text = "Mein Layout"
                                          k.txtRfzX.Text = "25"
+                                         k.txtRfzY.Text = "99999999999"
                                          k.chkQSO.Checked = True
                                          k.txtText1.Text = "MySigInfo"
                                          zifferDurch = Not Tippen(k.txtDatY, "7"c)
@@ -91,7 +92,7 @@ Public Class KarteTests
         Assert.Equal(" es ist das Layout  Mein Layout  eingestellt", layoutName)
         NeuerStart()
         With QSL_Kartendrucken.My.Settings
-            Assert.Equal({"Mein Layout", "25", "True", "MySigInfo"}, {.Name, CStr(.RufzX), CStr(.QSO), .Text1Text})
+            Assert.Equal({"Mein Layout", "25", "10", "True", "MySigInfo"}, {.Name, CStr(.RufzX), CStr(.RufzY), CStr(.QSO), .Text1Text})
         End With
         Assert.True(zifferDurch)
         Assert.False(buchstabeDurch)
@@ -105,7 +106,7 @@ Public Class KarteTests
     End Function
 
     <Fact>
-    Sub Gespeichertes_Layout_wird_geladen_und_gezeigt()
+    Sub Gespeichertes_Layout_wird_geladen_und_gezeigt_eine_leere_Datei_wird_abgewiesen()
         Dim kar = TempDatei(Nothing, ".kar")
         Dim geladen As String = Nothing
         ImLayout(S("frmKartendaten", Sub(f)
@@ -114,6 +115,10 @@ Public Class KarteTests
                                          Knopf(f, "Speichern").PerformClick()
                                      End Sub),
                  S("Save As", Datei(kar)),
+                 S("frmKartendaten", Klick("Laden")),
+                 S("Kartendaten Einlesen", Datei(TempDatei("", ".kar"))),
+                 S("Achtung", Klick("Yes")),
+                 S("ACHTUNG", Klick("OK")),
                  S("frmKartendaten", Sub(f)
                                          CType(f, frmKartendaten).txtRfzX.Text = "99"
                                          CType(f, frmKartendaten).chkTxt2.Checked = False
@@ -167,7 +172,7 @@ Public Class KarteTests
         For Each teil In {"15.03.2024", "14:30", "FT8", "14.074", "-10", "DE-0001", "VY73"}
             Assert.Contains(teil, karten("DL1AB"))
         Next
-        Assert.Contains("7.074", karten("OE3XYZ"))
+        Assert.Contains("7.100", karten("OE3XYZ"))
         ' Text1 in its own font of 24 pt, Text2 in the value font of 10 pt.
         Assert.InRange(Höhe(karten("DL1AB"), "DE-0001"), 20, 30)
         Assert.InRange(Höhe(karten("DL1AB"), "VY73"), 8, 13)
@@ -189,7 +194,7 @@ Public Class KarteTests
             Assert.Contains(teil, karten("DL1AB"))
         Next
         Assert.Contains("40m", karten("OE3XYZ"))
-        Assert.DoesNotContain("7.074", karten("OE3XYZ"))
+        Assert.DoesNotContain("7.100", karten("OE3XYZ"))
     End Sub
 
     <Fact>
