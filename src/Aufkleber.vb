@@ -101,6 +101,7 @@ Ende:
         farbeText = Color.Black
         Dim grossBrush As New SolidBrush(farbeRufz)
         Dim feinBrush As New SolidBrush(farbeText)
+        Dim linienPen As New Pen(farbeText, 0)
         ' From here on all coordinates are millimetres. The sheet has 3 columns at x 0, 70 and 140
         ' and 7 rows at y 0, 42, 84, 126, 168, 210 and 252. Rows are 42 mm apart, and 3 x 7 gives
         ' the 21 labels.
@@ -167,12 +168,12 @@ Ende:
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 140, 285)
         ' A pen width of 0 draws the thinnest line the device can render, whatever the millimetre
         ' page unit.
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 140, 269, 203, 269)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 158, 269, 158, 282)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 167, 269, 167, 282)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 180, 269, 180, 282)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 195, 269, 195, 282)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 140, 264, 63, 18)
+        e.Graphics.DrawLine(linienPen, 140, 269, 203, 269)
+        e.Graphics.DrawLine(linienPen, 158, 269, 158, 282)
+        e.Graphics.DrawLine(linienPen, 167, 269, 167, 282)
+        e.Graphics.DrawLine(linienPen, 180, 269, 180, 282)
+        e.Graphics.DrawLine(linienPen, 195, 269, 195, 282)
+        e.Graphics.DrawRectangle(linienPen, 140, 264, 63, 18)
         ' On the last record the jump goes to Ende, whose increment moves AufklStart past it to
         ' Druckdaten.Length.
         If AufklStart = (Druckdaten.Length() - 1) Then
@@ -189,12 +190,12 @@ Platz2:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 111, 273)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 126, 273)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 70, 285)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 70, 269, 133, 269)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 88, 269, 88, 282)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 97, 269, 97, 282)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 110, 269, 110, 282)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 125, 269, 125, 282)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 70, 264, 63, 18)
+        e.Graphics.DrawLine(linienPen, 70, 269, 133, 269)
+        e.Graphics.DrawLine(linienPen, 88, 269, 88, 282)
+        e.Graphics.DrawLine(linienPen, 97, 269, 97, 282)
+        e.Graphics.DrawLine(linienPen, 110, 269, 110, 282)
+        e.Graphics.DrawLine(linienPen, 125, 269, 125, 282)
+        e.Graphics.DrawRectangle(linienPen, 70, 264, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -209,12 +210,12 @@ Platz3:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 41, 273)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 56, 273)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 0, 285)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 0, 269, 63, 269)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 18, 269, 18, 282)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 27, 269, 27, 282)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 40, 269, 40, 282)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 55, 269, 55, 282)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 0, 264, 63, 18)
+        e.Graphics.DrawLine(linienPen, 0, 269, 63, 269)
+        e.Graphics.DrawLine(linienPen, 18, 269, 18, 282)
+        e.Graphics.DrawLine(linienPen, 27, 269, 27, 282)
+        e.Graphics.DrawLine(linienPen, 40, 269, 40, 282)
+        e.Graphics.DrawLine(linienPen, 55, 269, 55, 282)
+        e.Graphics.DrawRectangle(linienPen, 0, 264, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -229,12 +230,12 @@ Platz4:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 181, 231)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 196, 231)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 140, 243)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 140, 227, 203, 227)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 158, 227, 158, 240)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 167, 227, 167, 240)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 180, 227, 180, 240)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 195, 227, 195, 240)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 140, 222, 63, 18)
+        e.Graphics.DrawLine(linienPen, 140, 227, 203, 227)
+        e.Graphics.DrawLine(linienPen, 158, 227, 158, 240)
+        e.Graphics.DrawLine(linienPen, 167, 227, 167, 240)
+        e.Graphics.DrawLine(linienPen, 180, 227, 180, 240)
+        e.Graphics.DrawLine(linienPen, 195, 227, 195, 240)
+        e.Graphics.DrawRectangle(linienPen, 140, 222, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -249,12 +250,12 @@ Platz5:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 111, 231)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 126, 231)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 70, 243)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 70, 227, 133, 227)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 88, 227, 88, 240)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 97, 227, 97, 240)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 110, 227, 110, 240)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 125, 227, 125, 240)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 70, 222, 63, 18)
+        e.Graphics.DrawLine(linienPen, 70, 227, 133, 227)
+        e.Graphics.DrawLine(linienPen, 88, 227, 88, 240)
+        e.Graphics.DrawLine(linienPen, 97, 227, 97, 240)
+        e.Graphics.DrawLine(linienPen, 110, 227, 110, 240)
+        e.Graphics.DrawLine(linienPen, 125, 227, 125, 240)
+        e.Graphics.DrawRectangle(linienPen, 70, 222, 63, 18)
 
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
@@ -270,12 +271,12 @@ Platz6:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 41, 231)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 56, 231)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 0, 243)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 0, 227, 63, 227)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 18, 227, 18, 240)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 27, 227, 27, 240)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 40, 227, 40, 240)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 55, 227, 55, 240)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 0, 222, 63, 18)
+        e.Graphics.DrawLine(linienPen, 0, 227, 63, 227)
+        e.Graphics.DrawLine(linienPen, 18, 227, 18, 240)
+        e.Graphics.DrawLine(linienPen, 27, 227, 27, 240)
+        e.Graphics.DrawLine(linienPen, 40, 227, 40, 240)
+        e.Graphics.DrawLine(linienPen, 55, 227, 55, 240)
+        e.Graphics.DrawRectangle(linienPen, 0, 222, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -290,12 +291,12 @@ Platz7:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 181, 189)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 196, 189)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 140, 201)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 140, 185, 203, 185)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 158, 185, 158, 198)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 167, 185, 167, 198)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 180, 185, 180, 198)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 195, 185, 195, 198)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 140, 180, 63, 18)
+        e.Graphics.DrawLine(linienPen, 140, 185, 203, 185)
+        e.Graphics.DrawLine(linienPen, 158, 185, 158, 198)
+        e.Graphics.DrawLine(linienPen, 167, 185, 167, 198)
+        e.Graphics.DrawLine(linienPen, 180, 185, 180, 198)
+        e.Graphics.DrawLine(linienPen, 195, 185, 195, 198)
+        e.Graphics.DrawRectangle(linienPen, 140, 180, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -310,12 +311,12 @@ Platz8:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 111, 189)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 126, 189)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 70, 201)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 70, 185, 133, 185)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 88, 185, 88, 198)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 97, 185, 97, 198)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 110, 185, 110, 198)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 125, 185, 125, 198)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 70, 180, 63, 18)
+        e.Graphics.DrawLine(linienPen, 70, 185, 133, 185)
+        e.Graphics.DrawLine(linienPen, 88, 185, 88, 198)
+        e.Graphics.DrawLine(linienPen, 97, 185, 97, 198)
+        e.Graphics.DrawLine(linienPen, 110, 185, 110, 198)
+        e.Graphics.DrawLine(linienPen, 125, 185, 125, 198)
+        e.Graphics.DrawRectangle(linienPen, 70, 180, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -330,12 +331,12 @@ Platz9:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 41, 189)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 56, 189)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 0, 201)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 0, 185, 63, 185)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 18, 185, 18, 198)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 27, 185, 27, 198)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 40, 185, 40, 198)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 55, 185, 55, 198)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 0, 180, 63, 18)
+        e.Graphics.DrawLine(linienPen, 0, 185, 63, 185)
+        e.Graphics.DrawLine(linienPen, 18, 185, 18, 198)
+        e.Graphics.DrawLine(linienPen, 27, 185, 27, 198)
+        e.Graphics.DrawLine(linienPen, 40, 185, 40, 198)
+        e.Graphics.DrawLine(linienPen, 55, 185, 55, 198)
+        e.Graphics.DrawRectangle(linienPen, 0, 180, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -350,12 +351,12 @@ Platz10:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 181, 147)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 196, 147)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 140, 159)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 140, 143, 203, 143)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 158, 143, 158, 156)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 167, 143, 167, 156)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 180, 143, 180, 156)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 195, 143, 195, 156)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 140, 138, 63, 18)
+        e.Graphics.DrawLine(linienPen, 140, 143, 203, 143)
+        e.Graphics.DrawLine(linienPen, 158, 143, 158, 156)
+        e.Graphics.DrawLine(linienPen, 167, 143, 167, 156)
+        e.Graphics.DrawLine(linienPen, 180, 143, 180, 156)
+        e.Graphics.DrawLine(linienPen, 195, 143, 195, 156)
+        e.Graphics.DrawRectangle(linienPen, 140, 138, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -370,12 +371,12 @@ Platz11:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 111, 147)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 126, 147)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 70, 159)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 70, 143, 133, 143)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 88, 143, 88, 156)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 97, 143, 97, 156)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 110, 143, 110, 156)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 125, 143, 125, 156)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 70, 138, 63, 18)
+        e.Graphics.DrawLine(linienPen, 70, 143, 133, 143)
+        e.Graphics.DrawLine(linienPen, 88, 143, 88, 156)
+        e.Graphics.DrawLine(linienPen, 97, 143, 97, 156)
+        e.Graphics.DrawLine(linienPen, 110, 143, 110, 156)
+        e.Graphics.DrawLine(linienPen, 125, 143, 125, 156)
+        e.Graphics.DrawRectangle(linienPen, 70, 138, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -390,12 +391,12 @@ Platz12:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 41, 147)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 56, 147)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 0, 159)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 0, 143, 63, 143)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 18, 143, 18, 156)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 27, 143, 27, 156)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 40, 143, 40, 156)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 55, 143, 55, 156)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 0, 138, 63, 18)
+        e.Graphics.DrawLine(linienPen, 0, 143, 63, 143)
+        e.Graphics.DrawLine(linienPen, 18, 143, 18, 156)
+        e.Graphics.DrawLine(linienPen, 27, 143, 27, 156)
+        e.Graphics.DrawLine(linienPen, 40, 143, 40, 156)
+        e.Graphics.DrawLine(linienPen, 55, 143, 55, 156)
+        e.Graphics.DrawRectangle(linienPen, 0, 138, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -410,12 +411,12 @@ Platz13:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 181, 105)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 196, 105)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 140, 117)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 140, 101, 203, 101)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 158, 101, 158, 114)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 167, 101, 167, 114)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 180, 101, 180, 114)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 195, 101, 195, 114)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 140, 96, 63, 18)
+        e.Graphics.DrawLine(linienPen, 140, 101, 203, 101)
+        e.Graphics.DrawLine(linienPen, 158, 101, 158, 114)
+        e.Graphics.DrawLine(linienPen, 167, 101, 167, 114)
+        e.Graphics.DrawLine(linienPen, 180, 101, 180, 114)
+        e.Graphics.DrawLine(linienPen, 195, 101, 195, 114)
+        e.Graphics.DrawRectangle(linienPen, 140, 96, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -430,12 +431,12 @@ Platz14:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 111, 105)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 126, 105)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 70, 117)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 70, 101, 133, 101)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 88, 101, 88, 114)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 97, 101, 97, 114)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 110, 101, 110, 114)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 125, 101, 125, 114)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 70, 96, 63, 18)
+        e.Graphics.DrawLine(linienPen, 70, 101, 133, 101)
+        e.Graphics.DrawLine(linienPen, 88, 101, 88, 114)
+        e.Graphics.DrawLine(linienPen, 97, 101, 97, 114)
+        e.Graphics.DrawLine(linienPen, 110, 101, 110, 114)
+        e.Graphics.DrawLine(linienPen, 125, 101, 125, 114)
+        e.Graphics.DrawRectangle(linienPen, 70, 96, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -450,12 +451,12 @@ Platz15:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 41, 105)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 56, 105)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 0, 117)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 0, 101, 63, 101)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 18, 101, 18, 114)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 27, 101, 27, 114)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 40, 101, 40, 114)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 55, 101, 55, 114)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 0, 96, 63, 18)
+        e.Graphics.DrawLine(linienPen, 0, 101, 63, 101)
+        e.Graphics.DrawLine(linienPen, 18, 101, 18, 114)
+        e.Graphics.DrawLine(linienPen, 27, 101, 27, 114)
+        e.Graphics.DrawLine(linienPen, 40, 101, 40, 114)
+        e.Graphics.DrawLine(linienPen, 55, 101, 55, 114)
+        e.Graphics.DrawRectangle(linienPen, 0, 96, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -470,12 +471,12 @@ Platz16:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 181, 63)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 196, 63)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 140, 75)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 140, 59, 203, 59)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 158, 59, 158, 72)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 167, 59, 167, 72)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 180, 59, 180, 72)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 195, 59, 195, 72)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 140, 54, 63, 18)
+        e.Graphics.DrawLine(linienPen, 140, 59, 203, 59)
+        e.Graphics.DrawLine(linienPen, 158, 59, 158, 72)
+        e.Graphics.DrawLine(linienPen, 167, 59, 167, 72)
+        e.Graphics.DrawLine(linienPen, 180, 59, 180, 72)
+        e.Graphics.DrawLine(linienPen, 195, 59, 195, 72)
+        e.Graphics.DrawRectangle(linienPen, 140, 54, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -490,12 +491,12 @@ Platz17:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 111, 63)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 126, 63)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 70, 75)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 70, 59, 133, 59)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 88, 59, 88, 72)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 97, 59, 97, 72)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 110, 59, 110, 72)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 125, 59, 125, 72)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 70, 54, 63, 18)
+        e.Graphics.DrawLine(linienPen, 70, 59, 133, 59)
+        e.Graphics.DrawLine(linienPen, 88, 59, 88, 72)
+        e.Graphics.DrawLine(linienPen, 97, 59, 97, 72)
+        e.Graphics.DrawLine(linienPen, 110, 59, 110, 72)
+        e.Graphics.DrawLine(linienPen, 125, 59, 125, 72)
+        e.Graphics.DrawRectangle(linienPen, 70, 54, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -510,12 +511,12 @@ Platz18:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 41, 63)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 56, 63)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 0, 75)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 0, 59, 63, 59)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 18, 59, 18, 72)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 27, 59, 27, 72)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 40, 59, 40, 72)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 55, 59, 55, 72)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 0, 54, 63, 18)
+        e.Graphics.DrawLine(linienPen, 0, 59, 63, 59)
+        e.Graphics.DrawLine(linienPen, 18, 59, 18, 72)
+        e.Graphics.DrawLine(linienPen, 27, 59, 27, 72)
+        e.Graphics.DrawLine(linienPen, 40, 59, 40, 72)
+        e.Graphics.DrawLine(linienPen, 55, 59, 55, 72)
+        e.Graphics.DrawRectangle(linienPen, 0, 54, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -530,14 +531,14 @@ Platz19:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 181, 21)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 196, 21)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 140, 33)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 140, 17, 203, 17)
+        e.Graphics.DrawLine(linienPen, 140, 17, 203, 17)
         ' In the top row the dividers run the full box height from 12 to 30, while the lower rows
         ' start them at the header line, 5 mm further down.
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 158, 12, 158, 30)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 167, 12, 167, 30)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 180, 12, 180, 30)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 195, 12, 195, 30)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 140, 12, 63, 18)
+        e.Graphics.DrawLine(linienPen, 158, 12, 158, 30)
+        e.Graphics.DrawLine(linienPen, 167, 12, 167, 30)
+        e.Graphics.DrawLine(linienPen, 180, 12, 180, 30)
+        e.Graphics.DrawLine(linienPen, 195, 12, 195, 30)
+        e.Graphics.DrawRectangle(linienPen, 140, 12, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -552,12 +553,12 @@ Platz20:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 111, 21)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 126, 21)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 70, 33)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 70, 17, 133, 17)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 88, 12, 88, 30)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 97, 12, 97, 30)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 110, 12, 110, 30)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 125, 12, 125, 30)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 70, 12, 63, 18)
+        e.Graphics.DrawLine(linienPen, 70, 17, 133, 17)
+        e.Graphics.DrawLine(linienPen, 88, 12, 88, 30)
+        e.Graphics.DrawLine(linienPen, 97, 12, 97, 30)
+        e.Graphics.DrawLine(linienPen, 110, 12, 110, 30)
+        e.Graphics.DrawLine(linienPen, 125, 12, 125, 30)
+        e.Graphics.DrawRectangle(linienPen, 70, 12, 63, 18)
         If AufklStart = (Druckdaten.Length() - 1) Then
             GoTo Ende
         End If
@@ -572,12 +573,12 @@ Platz21:
         e.Graphics.DrawString(Druckdaten(AufklStart).Mode, feinFont, feinBrush, 41, 21)
         e.Graphics.DrawString(Druckdaten(AufklStart).RSTab, feinFont, feinBrush, 56, 21)
         e.Graphics.DrawString("TNX FR NICE CONTAKT; VY 73   ", feinFont, Brushes.Black, 0, 33)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 0, 17, 63, 17)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 18, 12, 18, 30)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 27, 12, 27, 30)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 40, 12, 40, 30)
-        e.Graphics.DrawLine(New Pen(farbeText, 0), 55, 12, 55, 30)
-        e.Graphics.DrawRectangle(New Pen(farbeText, 0), 0, 12, 63, 18)
+        e.Graphics.DrawLine(linienPen, 0, 17, 63, 17)
+        e.Graphics.DrawLine(linienPen, 18, 12, 18, 30)
+        e.Graphics.DrawLine(linienPen, 27, 12, 27, 30)
+        e.Graphics.DrawLine(linienPen, 40, 12, 40, 30)
+        e.Graphics.DrawLine(linienPen, 55, 12, 55, 30)
+        e.Graphics.DrawRectangle(linienPen, 0, 12, 63, 18)
 Ende:
         ' After the 21st label or the last record AufklStart always advances, so the next sheet
         ' begins with the following record.
@@ -586,6 +587,7 @@ Ende:
         feinFont.Dispose()
         grossBrush.Dispose()
         feinBrush.Dispose()
+        linienPen.Dispose()
     End Sub
 
     ''' <summary>

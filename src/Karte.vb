@@ -38,6 +38,10 @@ Public Class Karte
     Private Sub Kartendruck_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles Kartendruck.PrintPage
         ' All layout X/Y settings are read as millimetres from the page origin.
         e.Graphics.PageUnit = GraphicsUnit.Millimeter
+        Dim RufzBrush As New SolidBrush(My.Settings.RufzFarbe)
+        Dim WerteBrush As New SolidBrush(My.Settings.WerteFarbe)
+        Dim Text1Brush As New SolidBrush(My.Settings.Text1Farbe)
+        Dim Text2Brush As New SolidBrush(My.Settings.Text2Farbe)
 
         ' FreqBand True means print the frequency, False means print the band. If the logged value
         ' is empty, the value derived from the other field is printed instead.
@@ -53,21 +57,21 @@ Public Class Karte
             End If
         End If
 
-        If My.Settings.Rufz = True Then e.Graphics.DrawString(Druckdaten(Vo).Rufzeichen, My.Settings.RufzFond, New SolidBrush(My.Settings.RufzFarbe), My.Settings.RufzX, My.Settings.RufzY)
-        If My.Settings.Datum = True Then e.Graphics.DrawString(Druckdaten(Vo).Datum, My.Settings.WerteFond, New SolidBrush(My.Settings.WerteFarbe), My.Settings.DatumX, My.Settings.DatumY)
-        If My.Settings.Zeit = True Then e.Graphics.DrawString(Druckdaten(Vo).Zeit, My.Settings.WerteFond, New SolidBrush(My.Settings.WerteFarbe), My.Settings.ZeitX, My.Settings.ZeitY)
+        If My.Settings.Rufz = True Then e.Graphics.DrawString(Druckdaten(Vo).Rufzeichen, My.Settings.RufzFond, RufzBrush, My.Settings.RufzX, My.Settings.RufzY)
+        If My.Settings.Datum = True Then e.Graphics.DrawString(Druckdaten(Vo).Datum, My.Settings.WerteFond, WerteBrush, My.Settings.DatumX, My.Settings.DatumY)
+        If My.Settings.Zeit = True Then e.Graphics.DrawString(Druckdaten(Vo).Zeit, My.Settings.WerteFond, WerteBrush, My.Settings.ZeitX, My.Settings.ZeitY)
 
-        If My.Settings.Mode = True Then e.Graphics.DrawString(Druckdaten(Vo).Mode, My.Settings.WerteFond, New SolidBrush(My.Settings.WerteFarbe), My.Settings.ModeX, My.Settings.ModeY)
-        If My.Settings.Frequenz = True Then e.Graphics.DrawString(FBWert, My.Settings.WerteFond, New SolidBrush(My.Settings.WerteFarbe), My.Settings.FreqX, My.Settings.FreqY)
-        If My.Settings.RST = True Then e.Graphics.DrawString(Druckdaten(Vo).RSTab, My.Settings.WerteFond, New SolidBrush(My.Settings.WerteFarbe), My.Settings.RSTX, My.Settings.RSTY)
+        If My.Settings.Mode = True Then e.Graphics.DrawString(Druckdaten(Vo).Mode, My.Settings.WerteFond, WerteBrush, My.Settings.ModeX, My.Settings.ModeY)
+        If My.Settings.Frequenz = True Then e.Graphics.DrawString(FBWert, My.Settings.WerteFond, WerteBrush, My.Settings.FreqX, My.Settings.FreqY)
+        If My.Settings.RST = True Then e.Graphics.DrawString(Druckdaten(Vo).RSTab, My.Settings.WerteFond, WerteBrush, My.Settings.RSTX, My.Settings.RSTY)
         ' Check marks for fixed boxes on the card. They are printed whenever the layout enables
         ' them, independent of the contact.
-        If My.Settings.QSO = True Then e.Graphics.DrawString("x", My.Settings.WerteFond, New SolidBrush(My.Settings.WerteFarbe), My.Settings.QSOX, My.Settings.QSOY)
-        If My.Settings.SWL = True Then e.Graphics.DrawString("x", My.Settings.WerteFond, New SolidBrush(My.Settings.WerteFarbe), My.Settings.SWLX, My.Settings.SWLY)
-        If My.Settings.PSE = True Then e.Graphics.DrawString("x", My.Settings.WerteFond, New SolidBrush(My.Settings.WerteFarbe), My.Settings.PSEX, My.Settings.PSEY)
-        If My.Settings.TNX = True Then e.Graphics.DrawString("x", My.Settings.WerteFond, New SolidBrush(My.Settings.WerteFarbe), My.Settings.TNXX, My.Settings.TNXY)
-        If My.Settings.Mobil = True Then e.Graphics.DrawString("X", My.Settings.WerteFond, New SolidBrush(My.Settings.WerteFarbe), My.Settings.MobilX, My.Settings.MobilY)
-        If My.Settings.Portabel = True Then e.Graphics.DrawString("X", My.Settings.WerteFond, New SolidBrush(My.Settings.WerteFarbe), My.Settings.PortabelX, My.Settings.PortabelY)
+        If My.Settings.QSO = True Then e.Graphics.DrawString("x", My.Settings.WerteFond, WerteBrush, My.Settings.QSOX, My.Settings.QSOY)
+        If My.Settings.SWL = True Then e.Graphics.DrawString("x", My.Settings.WerteFond, WerteBrush, My.Settings.SWLX, My.Settings.SWLY)
+        If My.Settings.PSE = True Then e.Graphics.DrawString("x", My.Settings.WerteFond, WerteBrush, My.Settings.PSEX, My.Settings.PSEY)
+        If My.Settings.TNX = True Then e.Graphics.DrawString("x", My.Settings.WerteFond, WerteBrush, My.Settings.TNXX, My.Settings.TNXY)
+        If My.Settings.Mobil = True Then e.Graphics.DrawString("X", My.Settings.WerteFond, WerteBrush, My.Settings.MobilX, My.Settings.MobilY)
+        If My.Settings.Portabel = True Then e.Graphics.DrawString("X", My.Settings.WerteFond, WerteBrush, My.Settings.PortabelX, My.Settings.PortabelY)
         Dim Text1Wert As String
 
         ' These keywords pull a per-contact field. Any other text is printed literally on every
@@ -86,7 +90,7 @@ Public Class Karte
         End Select
 
         ' Uses its own font and colour setting.
-        If My.Settings.Text1 = True Then e.Graphics.DrawString(Text1Wert, My.Settings.Text1Fond, New SolidBrush(My.Settings.Text1Farbe), My.Settings.Text1X, My.Settings.Text1Y)
+        If My.Settings.Text1 = True Then e.Graphics.DrawString(Text1Wert, My.Settings.Text1Fond, Text1Brush, My.Settings.Text1X, My.Settings.Text1Y)
         Dim Text2Wert As String
 
         Select Case My.Settings.Text2Text
@@ -102,7 +106,11 @@ Public Class Karte
                 Text2Wert = My.Settings.Text2Text
         End Select
 
-        If My.Settings.Text2 = True Then e.Graphics.DrawString(Text2Wert, My.Settings.Text2Fond, New SolidBrush(My.Settings.Text2Farbe), My.Settings.Text2X, My.Settings.Text2Y)
+        If My.Settings.Text2 = True Then e.Graphics.DrawString(Text2Wert, My.Settings.Text2Fond, Text2Brush, My.Settings.Text2X, My.Settings.Text2Y)
+        RufzBrush.Dispose()
+        WerteBrush.Dispose()
+        Text1Brush.Dispose()
+        Text2Brush.Dispose()
 
     End Sub
 
