@@ -1,4 +1,3 @@
-Imports System.ComponentModel.Design
 Public Class Anzeige
     Private Sub RichTextBox1_TextChanged(sender As Object, e As EventArgs) Handles RichTextBox1.TextChanged
 

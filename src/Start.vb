@@ -1,11 +1,3 @@
-Imports System.ComponentModel.DataAnnotations
-Imports System.Drawing.Printing
-Imports System.Runtime.CompilerServices
-Imports System.Windows.Forms.Design
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement.CheckBox
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement.Header
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement.ProgressBar
-
 Public Class Start
     Dim Drucker As String ' Gewählter Drucker
     ''' <summary>
@@ -34,7 +26,6 @@ Public Class Start
             Bedingung.Close()
         End If
 
-        Dim Einträge As New PrintDocument
         ' The loop variable hides the field Drucker, so the field is not changed here.
         For Each Drucker As String In Printing.PrinterSettings.InstalledPrinters
             ComboBox1.Items.Add(Drucker)

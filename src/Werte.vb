@@ -1,7 +1,3 @@
-Imports System.ComponentModel.Design
-Imports System.Security.Cryptography.Pkcs
-Imports System.Windows.Forms.Design
-
 ''' <summary>
 ''' Module members are shared by all forms, so Phad, Druckdaten and KartenDat exist once for the
 ''' whole program.
