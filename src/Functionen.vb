@@ -31,12 +31,12 @@ Module Functionen
             End If
         Next
 
-        Werte.Falsche = True
+        Werte.DateiGültig = True
         ' Kopf is at least 1 once <EOH> is found, so 0 can only mean no header end was found.
-        ' Falsche stays True only for a valid file.
+        ' DateiGültig stays True only for a valid file.
         If Kopf = 0 Then
             MsgBox("Sie haben eine ungültige Datei ausgewählt!", MsgBoxStyle.OkCancel, "ACHTUNG")
-            Werte.Falsche = False
+            Werte.DateiGültig = False
             Exit Sub
         End If
 

@@ -1,10 +1,9 @@
 Public Class Start
     Dim Drucker As String ' Gewählter Drucker
     ''' <summary>
-    ''' Despite the name, True means a file was chosen, and callers go on only then. It is set in
-    ''' DateiLaden.
+    ''' True when a file was chosen; callers go on only then. It is set in DateiLaden.
     ''' </summary>
-    Dim Abbruch As Boolean ' Datei-Bearbeiten ungültig
+    Dim DateiGewählt As Boolean
     Private Sub Button1_Click(sender As Object, e As EventArgs)
 
     End Sub
@@ -47,12 +46,12 @@ Public Class Start
         My.Settings.Ducker = ComboBox1.Text
         My.Settings.Save()
         Call DateiLaden()
-        If Abbruch = True Then
+        If DateiGewählt = True Then
             Visible = False
             Call Datenbankfüllen()
             ' The form is made visible again only in this branch. Otherwise it stays hidden while
             ' the label dialog runs.
-            If Falsche = False Then
+            If DateiGültig = False Then
                 Visible = True
             Else
                 Call QSODatenAuswerten()
@@ -67,7 +66,7 @@ Public Class Start
     ''' </summary>
     Private Sub cmdAnzeige_Click(sender As Object, e As EventArgs) Handles cmdAnzeige.Click
         Call DateiLaden()
-        If Abbruch = True Then
+        If DateiGewählt = True Then
             Visible = False
             Anzeige.ShowDialog()
 
@@ -102,9 +101,9 @@ Public Class Start
         OpenFileDialog1.Title = "ADIF-Datei auswählen"
         Dim result As DialogResult = OpenFileDialog1.ShowDialog() ' Open the Open File dialog 
         ' Any result but Cancel counts as a chosen file. On Cancel, Phad keeps its old value.
-        Abbruch = True
+        DateiGewählt = True
         If result = DialogResult.Cancel Then
-            Abbruch = False
+            DateiGewählt = False
             Exit Sub
         End If
 
@@ -115,7 +114,7 @@ Public Class Start
         My.Settings.Ducker = ComboBox1.Text
         My.Settings.Save()
         Call DateiLaden()
-        If Abbruch = True Then
+        If DateiGewählt = True Then
             Visible = False
             Call Datenbankfüllen()
             Call QSODatenAuswerten()

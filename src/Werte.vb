@@ -87,5 +87,5 @@ Module Werte
     Public KartenDat As KarDat
     Public FBWert As String
     Public Menge As Integer
-    Public Falsche As Boolean
+    Public DateiGültig As Boolean
 End Module
