@@ -95,13 +95,9 @@ Ende:
     Private Sub AufkleberDruck_PrintPage(sender As Object, e As PrintPageEventArgs) Handles AufkleberDruck.PrintPage
         Dim grossFont As New Font("Arial", 24, System.Drawing.FontStyle.Bold)
         Dim feinFont As New Font("Arial", 9)
-        Dim farbeRufz As New Color
-        Dim farbeText As New Color
-        farbeRufz = RufzFarbe
-        farbeText = Color.Black
-        Dim grossBrush As New SolidBrush(farbeRufz)
-        Dim feinBrush As New SolidBrush(farbeText)
-        Dim linienPen As New Pen(farbeText, 0)
+        Dim grossBrush As New SolidBrush(RufzFarbe)
+        Dim feinBrush As New SolidBrush(Color.Black)
+        Dim linienPen As New Pen(Color.Black, 0)
         ' From here on all coordinates are millimetres. The sheet has 3 columns at x 0, 70 and 140
         ' and 7 rows at y 0, 42, 84, 126, 168, 210 and 252. Rows are 42 mm apart, and 3 x 7 gives
         ' the 21 labels.
@@ -156,8 +152,7 @@ Ende:
         ' below the row top and is 63 x 18 mm, with its header line at +17 and dividers at +18,
         ' +27, +40 and +55.
         e.Graphics.DrawString("To Radio ", feinFont, Brushes.Black, 140, 252) 'Erste Zeile links
-        ' Only the call sign uses the chosen RufzFarbe. "To Radio" and the closing line are always
-        ' black, and the table uses farbeText.
+        ' Only the call sign uses the chosen RufzFarbe; the texts and the table are black.
         e.Graphics.DrawString(Druckdaten(AufklStart).Rufzeichen, grossFont, grossBrush, 152, 252)
         e.Graphics.DrawString("  Date       UTC    QRG       Mod       RST", feinFont, feinBrush, 144, 265)
         e.Graphics.DrawString(Druckdaten(AufklStart).Datum, feinFont, feinBrush, 141, 273)

@@ -3,7 +3,6 @@ Module Functionen
     Private AuswerteDaten() As String
     Private Kopf As Integer
     Public QSOAnzahl As Integer
-    Private QSO
     Public Sub Datenbankfüllen()
 
         QSOAnzahl = 0
@@ -20,10 +19,7 @@ Module Functionen
         Dim Zaehl As Integer = 0
         Dim Zaehl2 As Integer
 
-        Dim Kopftext As String
-        Kopftext = 0
-
-        For Zaehl = 0 To Daten.LongCount - 1
+        For Zaehl = 0 To Daten.Count - 1
             If Daten(Zaehl) = "<EOH>" Then        'Prüft ob Auswertedaten und nimmt die Schleifenzahl des Auswertedatenanfangs auf um diese später zu überspringen
                 ' Records start on the line after the <EOH> line; a blank line there joins as nothing.
                 Kopf = Zaehl + 1

@@ -1,6 +1,5 @@
 Module LadenundSichern
 
-    Private DVColor As Integer
     Private DRColor As String
 
     ''' <summary>
