@@ -476,11 +476,8 @@ Public Class frmKartendaten
 
         OpenFileDialog1.Title = "Kartendaten Einlesen"
         Select Case OpenFileDialog1.ShowDialog()
-            ' ShowDialog returns a DialogResult. MsgBoxResult.Ok and MsgBoxResult.Yes have the
-            ' same numeric values as DialogResult.OK and DialogResult.Yes, so these comparisons
-            ' match.
-            Case MsgBoxResult.Ok
-                If MessageBox.Show("Die aktuellen Kartendaten Werden Überschrieben!", "Achtung", MessageBoxButtons.YesNo) = MsgBoxResult.Yes Then
+            Case DialogResult.OK
+                If MessageBox.Show("Die aktuellen Kartendaten Werden Überschrieben!", "Achtung", MessageBoxButtons.YesNo) = DialogResult.Yes Then
                     ' Kartenort changes only after the overwrite question is confirmed. Declining
                     ' leaves both the stored path and the settings as they were.
                     My.Settings.Kartenort = OpenFileDialog1.FileName
@@ -491,7 +488,7 @@ Public Class frmKartendaten
                         MsgBox("Sie haben eine ungültige Datei ausgewählt!", MsgBoxStyle.OkOnly, "ACHTUNG")
                     End Try
                 End If
-            Case MsgBoxResult.Cancel
+            Case DialogResult.Cancel
                 Exit Sub
         End Select
         ' This runs after OK whether or not the load was confirmed. It refreshes every control
